@@ -57,4 +57,14 @@ Public Class ThemeTests
                       "NewCSS/css/style.css", "NewCSS/css/style_co.css", "NewCSS/css/style_JALROTOR.css", "NewCSS/css/style_JALROTOR_blue.css",
                       "NewCSS/css/style_JALROTOR_orange.css", "NewCSS/css/style_selnora.css", "NewCSS/css/style_selnora_gray.css"}, links)
     End Sub
+
+    <Fact>
+    Public Sub EveryLinkedStyleSheetAndImageIsServed()
+        Dim paths = Regex.Matches(Site.GetPage(), "(?:href|src)=""(App_Themes/[^""]+)""").Select(Function(m) m.Groups(1).Value).ToList()
+        ' Twelve style sheets, three images and two image buttons.
+        Assert.Equal(17, paths.Count)
+        For Each p In paths
+            Assert.Equal(HttpStatusCode.OK, Site.Client.GetAsync(p).Result.StatusCode)
+        Next
+    End Sub
 End Class
