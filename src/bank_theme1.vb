@@ -233,9 +233,8 @@ Public Class bank_theme1
     Private Shared  __BuildControl__control21_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Calendar), "CalendarView")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control22(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
-        ' Each channel is cast to Byte before Integer, so every literal must stay within 0 to 255
-        ' or the cast overflows.
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(81, Byte), Integer), CType(CType(154, Byte), Integer))
+        ' Each channel must stay within 0 to 255, or FromArgb throws.
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.Font.Bold = true
         __ctrl.ForeColor = System.Drawing.Color.White
         ' "0.7!" is a Single literal. Em sizes are relative to the parent element, so on a cell
@@ -246,7 +245,7 @@ Public Class bank_theme1
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control23(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(81, Byte), Integer), CType(CType(154, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
     End Sub
 
@@ -254,7 +253,7 @@ Public Class bank_theme1
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control24(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' #99ACDD gives weekend days a lighter blue background than the selected day.
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(153, Byte), Integer), CType(CType(172, Byte), Integer), CType(CType(221, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(153, 172, 221)
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
     End Sub
 
@@ -263,7 +262,7 @@ Public Class bank_theme1
     Private Sub __BuildControl__control25(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Days of the adjacent months get the theme blue as text colour, not as background. At
         ' 0.8em they come out slightly larger than the other cells.
-        __ctrl.ForeColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(81, Byte), Integer), CType(CType(154, Byte), Integer))
+        __ctrl.ForeColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.8!, System.Web.UI.WebControls.UnitType.Em))
     End Sub
 
@@ -272,7 +271,7 @@ Public Class bank_theme1
     Private Sub __BuildControl__control26(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Today's date is shown as black text on #B2C3E1, the same background as the day-name
         ' header row.
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(178, Byte), Integer), CType(CType(195, Byte), Integer), CType(CType(225, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(178, 195, 225)
         __ctrl.ForeColor = System.Drawing.Color.Black
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
     End Sub
@@ -293,14 +292,14 @@ Public Class bank_theme1
     Private Sub __BuildControl__control28(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         __ctrl.Font.Bold = true
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(178, Byte), Integer), CType(CType(195, Byte), Integer), CType(CType(225, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(178, 195, 225)
     End Sub
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control29(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' The title row is the only sub-style sized 0.8em together with bold white text.
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(81, Byte), Integer), CType(CType(154, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.BorderColor = System.Drawing.Color.Black
         __ctrl.Font.Bold = true
         __ctrl.ForeColor = System.Drawing.Color.White
@@ -322,7 +321,7 @@ Public Class bank_theme1
         Dim __ctrl As System.Web.UI.WebControls.Calendar = CType(ctrl, System.Web.UI.WebControls.Calendar)
         __ctrl.BackColor = System.Drawing.Color.White
         ' #EFE6F7 is a pale lilac border colour.
-        __ctrl.BorderColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(230, Byte), Integer), CType(CType(247, Byte), Integer))
+        __ctrl.BorderColor = System.Drawing.Color.FromArgb(239, 230, 247)
         __ctrl.CellPadding = 4
         __ctrl.DayNameFormat = System.Web.UI.WebControls.DayNameFormat.Shortest
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
@@ -352,7 +351,7 @@ Public Class bank_theme1
     Private Function __BuildControl__control31(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.ValidationSummary = CType(ctrl, System.Web.UI.WebControls.ValidationSummary)
         ' #FEFEED is a near-white pale yellow behind the red error text.
-        __ctrl.BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(254, Byte), Integer), CType(CType(237, Byte), Integer))
+        __ctrl.BackColor = System.Drawing.Color.FromArgb(254, 254, 237)
         __ctrl.ForeColor = System.Drawing.Color.Red
         __ctrl.BorderColor = System.Drawing.Color.Silver
         __ctrl.BorderStyle = System.Web.UI.WebControls.BorderStyle.Solid
