@@ -21,9 +21,9 @@ Public Class bank_theme1
     ''' A skin key pairs the exact control type with the SkinID. A control picks up this skin only
     ''' when its own type is Image and its SkinID matches this string exactly.
     ''' </summary>
-    Private Shared  __BuildControl__control2_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerCalendar")
+    Private Shared  __BuildImageSkin_DTPickerCalendar_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerCalendar")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control2(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerCalendar(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         ' The cast cannot fail here, because this method is registered only for the Image type
         ' under this key.
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
@@ -35,9 +35,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control3_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerCalendarDisabled")
+    Private Shared  __BuildImageSkin_DTPickerCalendarDisabled_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerCalendarDisabled")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control3(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerCalendarDisabled(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/DTPickerCalendarDisabled.png"
         __ctrl.AlternateText = "DTPickerCalendarDisabled"
@@ -45,9 +45,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control4_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerclose")
+    Private Shared  __BuildImageSkin_DTPickerclose_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerclose")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control4(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerclose(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/DTPickerclose.gif"
         __ctrl.AlternateText = "DTPickerclose"
@@ -55,9 +55,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control5_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerdrop")
+    Private Shared  __BuildImageSkin_DTPickerdrop_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerdrop")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control5(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerdrop(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/DTPickerdrop.gif"
         __ctrl.AlternateText = "DTPickerdrop"
@@ -65,9 +65,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control6_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerleft")
+    Private Shared  __BuildImageSkin_DTPickerleft_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerleft")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control6(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerleft(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/DTPickerleft.gif"
         __ctrl.AlternateText = "DTPickerleft"
@@ -75,9 +75,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control7_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerright")
+    Private Shared  __BuildImageSkin_DTPickerright_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "DTPickerright")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control7(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_DTPickerright(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/DTPickerright.gif"
         __ctrl.AlternateText = "DTPickerright"
@@ -85,9 +85,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control8_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_New")
+    Private Shared  __BuildImageSkin_Grid_New_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_New")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control8(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_Grid_New(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/Grid_New.gif"
         __ctrl.AlternateText = "Grid_New"
@@ -95,9 +95,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control9_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_Refresh")
+    Private Shared  __BuildImageSkin_Grid_Refresh_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_Refresh")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control9(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_Grid_Refresh(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/Grid_Refresh.gif"
         __ctrl.AlternateText = "Grid_Refresh"
@@ -105,9 +105,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control10_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_RefreshDisabled")
+    Private Shared  __BuildImageSkin_Grid_RefreshDisabled_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_RefreshDisabled")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control10(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_Grid_RefreshDisabled(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/Grid_RefreshDisabled.gif"
         __ctrl.AlternateText = "Grid_RefreshDisabled"
@@ -115,9 +115,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control11_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "grid_select")
+    Private Shared  __BuildImageSkin_grid_select_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "grid_select")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control11(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_grid_select(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/grid_select.gif"
         __ctrl.AlternateText = "grid_select"
@@ -125,9 +125,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control12_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_SelectDisabled")
+    Private Shared  __BuildImageSkin_Grid_SelectDisabled_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "Grid_SelectDisabled")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control12(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_Grid_SelectDisabled(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/Grid_SelectDisabled.gif"
         __ctrl.AlternateText = "Grid_SelectDisabled"
@@ -135,9 +135,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control13_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "ImageNotAvailable")
+    Private Shared  __BuildImageSkin_ImageNotAvailable_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "ImageNotAvailable")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control13(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_ImageNotAvailable(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/ImageNotAvailable.jpg"
         __ctrl.AlternateText = "ImageNotAvailable"
@@ -149,9 +149,9 @@ Public Class bank_theme1
     ''' The same SkinID is also registered for ImageButton further down with the same picture.
     ''' Change both entries together or the two controls will show different images.
     ''' </summary>
-    Private Shared  __BuildControl__control14_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "RecordSelector_Click")
+    Private Shared  __BuildImageSkin_RecordSelector_Click_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "RecordSelector_Click")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control14(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_RecordSelector_Click(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/RecordSelector_Click.png"
         __ctrl.AlternateText = "RecordSelector_Click"
@@ -159,9 +159,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control15_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "RecordSelector_ClickDisabled")
+    Private Shared  __BuildImageSkin_RecordSelector_ClickDisabled_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "RecordSelector_ClickDisabled")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control15(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_RecordSelector_ClickDisabled(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/RecordSelector_ClickDisabled.png"
         __ctrl.AlternateText = "RecordSelector_ClickDisabled"
@@ -169,9 +169,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control16_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_1")
+    Private Shared  __BuildImageSkin_top_1_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_1")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control16(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_top_1(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/top_1.gif"
         __ctrl.AlternateText = "top_1"
@@ -179,9 +179,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control17_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_2")
+    Private Shared  __BuildImageSkin_top_2_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_2")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control17(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_top_2(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/top_2.gif"
         __ctrl.AlternateText = "top_2"
@@ -189,9 +189,9 @@ Public Class bank_theme1
     End Function
 
 
-    Private Shared  __BuildControl__control18_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_3")
+    Private Shared  __BuildImageSkin_top_3_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Image), "top_3")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control18(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageSkin_top_3(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.Image = CType(ctrl, System.Web.UI.WebControls.Image)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/top_3.gif"
         __ctrl.AlternateText = "top_3"
@@ -203,9 +203,9 @@ Public Class bank_theme1
     ''' ImageButton needs its own entry even though it derives from Image, because the skin key
     ''' holds the exact type. An ImageButton does not pick up the Image skin of the same SkinID.
     ''' </summary>
-    Private Shared  __BuildControl__control19_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ImageButton), "RecordSelector_Click")
+    Private Shared  __BuildImageButtonSkin_RecordSelector_Click_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ImageButton), "RecordSelector_Click")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control19(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageButtonSkin_RecordSelector_Click(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.ImageButton = CType(ctrl, System.Web.UI.WebControls.ImageButton)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/RecordSelector_Click.png"
         __ctrl.AlternateText = "RecordSelector_Click"
@@ -216,9 +216,9 @@ Public Class bank_theme1
     ''' <summary>
     ''' This mirrors the Image skin "Grid_Refresh" and points at the same file.
     ''' </summary>
-    Private Shared  __BuildControl__control20_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ImageButton), "Grid_Refresh")
+    Private Shared  __BuildImageButtonSkin_Grid_Refresh_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ImageButton), "Grid_Refresh")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control20(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildImageButtonSkin_Grid_Refresh(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.ImageButton = CType(ctrl, System.Web.UI.WebControls.ImageButton)
         __ctrl.ImageUrl = "~/App_Themes/bank_theme1/Images/Grid_Refresh.gif"
         __ctrl.AlternateText = "Grid_Refresh"
@@ -230,9 +230,9 @@ Public Class bank_theme1
     ''' The calendar is styled in two stages. The function registered under this key sets the
     ''' calendar's own properties, then hands each of its sub-styles to one of the helpers below.
     ''' </summary>
-    Private Shared  __BuildControl__control21_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Calendar), "CalendarView")
+    Private Shared  __BuildCalendarSkin_CalendarView_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.Calendar), "CalendarView")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control22(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarSelectedDayStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Each channel must stay within 0 to 255, or FromArgb throws.
         __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.Font.Bold = true
@@ -244,14 +244,14 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control23(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarSelectorStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
     End Sub
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control24(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarWeekendDayStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' #99ACDD gives weekend days a lighter blue background than the selected day.
         __ctrl.BackColor = System.Drawing.Color.FromArgb(153, 172, 221)
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
@@ -259,7 +259,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control25(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarOtherMonthDayStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Days of the adjacent months get the theme blue as text colour, not as background. At
         ' 0.8em they come out slightly larger than the other cells.
         __ctrl.ForeColor = System.Drawing.Color.FromArgb(65, 81, 154)
@@ -268,7 +268,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control26(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarTodayDayStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Today's date is shown as black text on #B2C3E1, the same background as the day-name
         ' header row.
         __ctrl.BackColor = System.Drawing.Color.FromArgb(178, 195, 225)
@@ -278,7 +278,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control27(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarNextPrevStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Next/previous links have no background of their own. They are white text that depends on
         ' the title row's #41519A background to be visible.
         __ctrl.VerticalAlign = System.Web.UI.WebControls.VerticalAlign.Bottom
@@ -289,7 +289,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control28(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarDayHeaderStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         __ctrl.Font.Bold = true
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
         __ctrl.BackColor = System.Drawing.Color.FromArgb(178, 195, 225)
@@ -297,7 +297,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control29(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarTitleStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' The title row is the only sub-style sized 0.8em together with bold white text.
         __ctrl.BackColor = System.Drawing.Color.FromArgb(65, 81, 154)
         __ctrl.BorderColor = System.Drawing.Color.Black
@@ -308,7 +308,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Sub __BuildControl__control30(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
+    Private Sub __BuildCalendarDayStyle(ByVal __ctrl As System.Web.UI.WebControls.TableItemStyle)
         ' Plain days only get a font size, so their colours come from the calendar's own
         ' black-on-white.
         __ctrl.Font.Size = New System.Web.UI.WebControls.FontUnit(New System.Web.UI.WebControls.Unit(0.7!, System.Web.UI.WebControls.UnitType.Em))
@@ -316,7 +316,7 @@ Public Class bank_theme1
 
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control21(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildCalendarSkin_CalendarView(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         ' The calendar cast is safe because this method is registered only for the Calendar type.
         Dim __ctrl As System.Web.UI.WebControls.Calendar = CType(ctrl, System.Web.UI.WebControls.Calendar)
         __ctrl.BackColor = System.Drawing.Color.White
@@ -330,15 +330,15 @@ Public Class bank_theme1
         __ctrl.Width = System.Web.UI.WebControls.Unit.Pixel(200)
         ' Each helper receives the calendar's own style object and changes it in place. Nothing is
         ' returned or assigned back.
-        __BuildControl__control22(__ctrl.SelectedDayStyle)
-        __BuildControl__control23(__ctrl.SelectorStyle)
-        __BuildControl__control24(__ctrl.WeekendDayStyle)
-        __BuildControl__control25(__ctrl.OtherMonthDayStyle)
-        __BuildControl__control26(__ctrl.TodayDayStyle)
-        __BuildControl__control27(__ctrl.NextPrevStyle)
-        __BuildControl__control28(__ctrl.DayHeaderStyle)
-        __BuildControl__control29(__ctrl.TitleStyle)
-        __BuildControl__control30(__ctrl.DayStyle)
+        __BuildCalendarSelectedDayStyle(__ctrl.SelectedDayStyle)
+        __BuildCalendarSelectorStyle(__ctrl.SelectorStyle)
+        __BuildCalendarWeekendDayStyle(__ctrl.WeekendDayStyle)
+        __BuildCalendarOtherMonthDayStyle(__ctrl.OtherMonthDayStyle)
+        __BuildCalendarTodayDayStyle(__ctrl.TodayDayStyle)
+        __BuildCalendarNextPrevStyle(__ctrl.NextPrevStyle)
+        __BuildCalendarDayHeaderStyle(__ctrl.DayHeaderStyle)
+        __BuildCalendarTitleStyle(__ctrl.TitleStyle)
+        __BuildCalendarDayStyle(__ctrl.DayStyle)
         Return __ctrl
     End Function
 
@@ -346,9 +346,9 @@ Public Class bank_theme1
     ''' <summary>
     ''' This is the only skin for ValidationSummary. Its SkinID matches the control type name.
     ''' </summary>
-    Private Shared  __BuildControl__control31_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ValidationSummary), "ValidationSummary")
+    Private Shared  __BuildValidationSummarySkin_ValidationSummary_skinKey As Object = System.Web.UI.PageTheme.CreateSkinKey(GetType(System.Web.UI.WebControls.ValidationSummary), "ValidationSummary")
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Private Function __BuildControl__control31(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
+    Private Function __BuildValidationSummarySkin_ValidationSummary(ByVal ctrl As System.Web.UI.Control) As System.Web.UI.Control
         Dim __ctrl As System.Web.UI.WebControls.ValidationSummary = CType(ctrl, System.Web.UI.WebControls.ValidationSummary)
         ' #FEFEED is a near-white pale yellow behind the red error text.
         __ctrl.BackColor = System.Drawing.Color.FromArgb(254, 254, 237)
@@ -433,29 +433,29 @@ Public Class bank_theme1
         MyBase.New()
         ' Indexer assignment replaces an existing entry instead of throwing. If two lines produce
         ' the same type and SkinID, the later one wins without any error.
-        __controlSkins(__BuildControl__control2_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control2))
-        __controlSkins(__BuildControl__control3_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control3))
-        __controlSkins(__BuildControl__control4_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control4))
-        __controlSkins(__BuildControl__control5_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control5))
-        __controlSkins(__BuildControl__control6_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control6))
-        __controlSkins(__BuildControl__control7_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control7))
-        __controlSkins(__BuildControl__control8_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control8))
-        __controlSkins(__BuildControl__control9_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control9))
-        __controlSkins(__BuildControl__control10_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control10))
-        __controlSkins(__BuildControl__control11_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control11))
-        __controlSkins(__BuildControl__control12_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control12))
-        __controlSkins(__BuildControl__control13_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control13))
-        __controlSkins(__BuildControl__control14_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control14))
-        __controlSkins(__BuildControl__control15_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control15))
-        __controlSkins(__BuildControl__control16_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control16))
-        __controlSkins(__BuildControl__control17_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control17))
-        __controlSkins(__BuildControl__control18_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control18))
-        __controlSkins(__BuildControl__control19_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control19))
-        __controlSkins(__BuildControl__control20_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control20))
+        __controlSkins(__BuildImageSkin_DTPickerCalendar_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerCalendar))
+        __controlSkins(__BuildImageSkin_DTPickerCalendarDisabled_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerCalendarDisabled))
+        __controlSkins(__BuildImageSkin_DTPickerclose_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerclose))
+        __controlSkins(__BuildImageSkin_DTPickerdrop_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerdrop))
+        __controlSkins(__BuildImageSkin_DTPickerleft_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerleft))
+        __controlSkins(__BuildImageSkin_DTPickerright_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_DTPickerright))
+        __controlSkins(__BuildImageSkin_Grid_New_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_Grid_New))
+        __controlSkins(__BuildImageSkin_Grid_Refresh_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_Grid_Refresh))
+        __controlSkins(__BuildImageSkin_Grid_RefreshDisabled_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_Grid_RefreshDisabled))
+        __controlSkins(__BuildImageSkin_grid_select_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_grid_select))
+        __controlSkins(__BuildImageSkin_Grid_SelectDisabled_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_Grid_SelectDisabled))
+        __controlSkins(__BuildImageSkin_ImageNotAvailable_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_ImageNotAvailable))
+        __controlSkins(__BuildImageSkin_RecordSelector_Click_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_RecordSelector_Click))
+        __controlSkins(__BuildImageSkin_RecordSelector_ClickDisabled_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_RecordSelector_ClickDisabled))
+        __controlSkins(__BuildImageSkin_top_1_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_top_1))
+        __controlSkins(__BuildImageSkin_top_2_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_top_2))
+        __controlSkins(__BuildImageSkin_top_3_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageSkin_top_3))
+        __controlSkins(__BuildImageButtonSkin_RecordSelector_Click_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageButtonSkin_RecordSelector_Click))
+        __controlSkins(__BuildImageButtonSkin_Grid_Refresh_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildImageButtonSkin_Grid_Refresh))
         ' The calendar is registered with the function that applies both its own properties and
         ' its sub-styles.
-        __controlSkins(__BuildControl__control21_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Calendar), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control21))
-        __controlSkins(__BuildControl__control31_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ValidationSummary), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control31))
+        __controlSkins(__BuildCalendarSkin_CalendarView_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.Calendar), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildCalendarSkin_CalendarView))
+        __controlSkins(__BuildValidationSummarySkin_ValidationSummary_skinKey) = New System.Web.UI.ControlSkin(GetType(System.Web.UI.WebControls.ValidationSummary), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildValidationSummarySkin_ValidationSummary))
         ' The flag is shared across instances, so it is set on the first construction in the
         ' application domain and then stays true.
         If Not __initialized Then
